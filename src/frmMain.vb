@@ -19,7 +19,7 @@ Public Class frmMain
         frmSelectImg.MultiSelect = True
         frmSelectImg.CheckedImgString = GetSetting("LearnRead", "settings", "imgselect")
         frmSelectImg.MinSelection = 9
-        frmSelectImg.LoadFolder(Application.StartupPath & "\images")
+        frmSelectImg.LoadFolder(Path.Combine(Application.StartupPath, "images"))
         ' GetSetting returns an empty string for a value never saved, which selects the defaults
         ' of 10 answers and 9 pictures.
         If GetSetting("LearnRead", "settings", "answersreq") = "" Then
@@ -73,7 +73,7 @@ Public Class frmMain
             ' becomes "cat". Each selected path must contain a dot, or Substring is given a
             ' negative length.
             Dim txt As String = frmSelectImg.SelectedImages(i).Substring(0, frmSelectImg.SelectedImages(i).LastIndexOf(".")).ToLower
-            txt = txt.Substring(txt.LastIndexOf("\") + 1, txt.Length - txt.LastIndexOf("\") - 1)
+            txt = txt.Substring(txt.LastIndexOf(Path.DirectorySeparatorChar) + 1, txt.Length - txt.LastIndexOf(Path.DirectorySeparatorChar) - 1)
             newitem.Title = txt
             newitem.TimesShown = 0
             newitem.TimesSelected = 0
