@@ -34,6 +34,8 @@ Public Class frmMain
         End If
 
         frmSelectImg.ShowDialog()
+        ' Closing the dialog without OK ends the program, before the choices are saved.
+        If frmSelectImg.Cancelled Then End
         SaveSetting("LearnRead", "settings", "imgselect", frmSelectImg.CheckedImgString)
         SaveSetting("LearnRead", "settings", "answersreq", frmSelectImg.NumericUpDown1.Value)
         SaveSetting("LearnRead", "settings", "numbuttons", frmSelectImg.ComboBoxNumButtons.Text)
