@@ -91,9 +91,9 @@ Public Class frmMain
         ' Centres the grid in the client area. For example, a width of 648 with 3 across gives 3 *
         ' 150 + 2 * 10 = 470 and a left edge of (648 - 470) / 2 = 89. The Double result of / is
         ' rounded when stored in an Integer.
-        Dim x As Integer = (Me.ClientRectangle.Width - ((NumAccross * 150) + (NumAccross - 1) * ButtonMargin)) / 2
+        Dim x As Integer = (Me.ClientRectangle.Width - ((NumAccross * ButtonWidth) + (NumAccross - 1) * ButtonMargin)) / 2
         Dim curx As Integer
-        Dim cury As Integer = (Me.ClientRectangle.Height - ((NumDown * 150) + (NumDown - 1) * ButtonMargin)) / 2
+        Dim cury As Integer = (Me.ClientRectangle.Height - ((NumDown * ButtonHeight) + (NumDown - 1) * ButtonMargin)) / 2
         ' NumAccross and NumDown must already be set by FormStartup. Buttons are filled row by
         ' row, so index w = row * NumAccross + column, counting from zero.
         ReDim ImgButton(NumAccross * NumDown - 1)
@@ -104,16 +104,16 @@ Public Class frmMain
                 ImgButton(w).Visible = True
                 ImgButton(w).Left = x
                 ImgButton(w).Top = cury
-                ImgButton(w).Width = 150
-                ImgButton(w).Height = 150
+                ImgButton(w).Width = ButtonWidth
+                ImgButton(w).Height = ButtonHeight
                 AddHandler ImgButton(w).ClickedCorrect, AddressOf ClickedCorrect
                 AddHandler ImgButton(w).ClickedWrong, AddressOf ClickedWrong
                 Me.Controls.Add(ImgButton(w))
-                x += ButtonMargin + 150
+                x += ButtonMargin + ButtonWidth
                 w += 1
             Next
-            x = (Me.ClientRectangle.Width - ((NumAccross * 150) + (NumAccross - 1) * ButtonMargin)) / 2
-            cury += ButtonMargin + 150
+            x = (Me.ClientRectangle.Width - ((NumAccross * ButtonWidth) + (NumAccross - 1) * ButtonMargin)) / 2
+            cury += ButtonMargin + ButtonHeight
         Next
     End Sub
 
