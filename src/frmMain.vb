@@ -87,19 +87,19 @@ Public Class frmMain
 
     Private Sub CreateButtons()
         Dim w As Integer = 1
-        Dim y As Integer
+        Dim column As Integer
         ' Centres the grid in the client area. For example, a width of 648 with 3 across gives 3 *
         ' 150 + 2 * 10 = 470 and a left edge of (648 - 470) / 2 = 89. The Double result of / is
         ' rounded when stored in an Integer.
         Dim x As Integer = (Me.ClientRectangle.Width - ((NumAccross * ButtonWidth) + (NumAccross - 1) * ButtonMargin)) / 2
-        Dim curx As Integer
+        Dim row As Integer
         Dim cury As Integer = (Me.ClientRectangle.Height - ((NumDown * ButtonHeight) + (NumDown - 1) * ButtonMargin)) / 2
         ' NumAccross and NumDown must already be set by FormStartup. Buttons are filled row by
-        ' row, so index w = row * NumAccross + column, counting from zero.
+        ' row, so index w = (row - 1) * NumAccross + column - 1, as row and column count from one.
         ReDim ImgButton(NumAccross * NumDown - 1)
         w = 0
-        For curx = 1 To NumDown
-            For y = 1 To NumAccross
+        For row = 1 To NumDown
+            For column = 1 To NumAccross
                 ImgButton(w) = New ctlButton
                 ImgButton(w).Visible = True
                 ImgButton(w).Left = x
