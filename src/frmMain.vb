@@ -67,7 +67,6 @@ Public Class frmMain
 
     Private Sub frmMain_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         CreateButtons()
-        Dim direx As New DirectoryInfo(Application.StartupPath & "\images")
         For i As Integer = 0 To UBound(frmSelectImg.SelectedImages)
             Dim newitem As New clsBtnImage
             newitem.ImageFile = frmSelectImg.SelectedImages(i)
