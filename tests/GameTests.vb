@@ -1,6 +1,6 @@
 ''' <summary>
-''' The jobs, through the program's own start: frmMain's default instance with its two dialogs
-''' answered as a person would.
+''' What a player does, through the program's own start: frmMain's default instance with its two
+''' dialogs answered as a person would.
 ''' </summary>
 Public Class GameTests
 

@@ -1,5 +1,5 @@
 ''' <summary>
-''' The rules that the jobs rest on, in the settings dialog and the car.
+''' The rules that the game rests on, in the settings dialog and the car.
 ''' </summary>
 Public Class PartTests
 
